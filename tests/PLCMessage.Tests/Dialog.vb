@@ -4,7 +4,7 @@
 ''' </summary>
 Friend Class Dialog
     ' Icon is the kind of icon the form draws: Question, Warning, Information or Error.
-    Public Caption, Text, Icon, Buttons, Focused As String
+    Public Caption, Text, Icon, Buttons As String
 
     Public Shared Function Answer(ByVal show As Action, Optional ByVal press As String = Nothing) As Dialog
         Dim seen As Dialog = Nothing
@@ -22,9 +22,8 @@ Friend Class Dialog
                     .Caption = form.Text,
                     .Text = CStr(form.GetType().GetField("msgbox_text", flags).GetValue(form)),
                     .Icon = form.GetType().GetField("alert_type", flags).GetValue(form).ToString(),
-                    .Buttons = String.Join(" ", buttons.Select(Function(b) b.Text)),
-                    .Focused = buttons.Where(Function(b) b.Focused).Select(Function(b) b.Text).FirstOrDefault()}
-                Dim pressed = buttons.FirstOrDefault(Function(b) b.Text = If(press, seen.Focused))
+                    .Buttons = String.Join(" ", buttons.Select(Function(b) b.Text))}
+                Dim pressed = buttons.FirstOrDefault(Function(b) If(press Is Nothing, b.Focused, b.Text = press))
                 If pressed Is Nothing Then form.Close() Else pressed.PerformClick()
             End Sub
         timer.Start()
