@@ -37,6 +37,7 @@ Public Class S008DblEndless
                                     "入力エラー", _
                                      System.Windows.Forms.MessageBoxButtons.OK, _
                                      System.Windows.Forms.MessageBoxIcon.Warning)
+        Return result = System.Windows.Forms.DialogResult.OK
     End Function
     ''' <summary>
     ''' 全てのコントロールのクリア確認メッセージを返す
@@ -93,6 +94,7 @@ Public Class S008DblEndless
                                     "入力エラー", _
                                      System.Windows.Forms.MessageBoxButtons.OK, _
                                      System.Windows.Forms.MessageBoxIcon.Warning)
+        Return result
 
     End Function
 

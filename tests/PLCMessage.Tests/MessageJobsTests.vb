@@ -61,7 +61,9 @@ Public Class MessageJobsTests
     Public Sub EmptyFieldWarningNamesTheField()
         Dim text = "【径間長】が未入力です。" & NL & " 入力項目を確認してください。"
         Dim ctrl As Control = New TextBox With {.Tag = "径間長"}
-        Expect(Sub() S008DblEndless.MSG_InputCheck(ctrl), "入力エラー", text, "OK", "Warning")
+        Dim acknowledged As Boolean
+        Expect(Sub() acknowledged = S008DblEndless.MSG_InputCheck(ctrl), "入力エラー", text, "OK", "Warning")
+        Assert.True(acknowledged)
         Expect(Sub() S017EndlessT.MSG_InputNull("径間長"), "入力エラー", text, "OK", "Warning")
     End Sub
 
@@ -73,7 +75,7 @@ Public Class MessageJobsTests
 
     <Fact>
     Public Sub InputFormatWarning()
-        Expect(Sub() S008DblEndless.MSG_InputErr(), "入力エラー", "入力形式が間違っています。", "OK", "Warning")
+        Inform(AddressOf S008DblEndless.MSG_InputErr, "入力エラー", "入力形式が間違っています。", "Warning")
         Expect(AddressOf S017EndlessT.MSG_InputErr, "入力エラー", "入力形式が間違っています。", "OK", "Warning")
     End Sub
 
