@@ -29,15 +29,13 @@ Public Class S008DblEndless
     ''' before any dialog appears.
     ''' </summary>
     Public Shared Function MSG_InputCheck(ByRef ctrl As System.Windows.Forms.Control) As Boolean
-        Dim result As System.Windows.Forms.DialogResult
-        result = MessageBoxCust.Show( _
+        Return MessageBoxCust.Show( _
                                    "【" & ctrl.Tag.ToString & "】が未入力です。" & _
                                     System.Environment.NewLine & _
                                     " 入力項目を確認してください。", _
                                     "入力エラー", _
                                      System.Windows.Forms.MessageBoxButtons.OK, _
-                                     System.Windows.Forms.MessageBoxIcon.Warning)
-        Return result = System.Windows.Forms.DialogResult.OK
+                                     System.Windows.Forms.MessageBoxIcon.Warning) = System.Windows.Forms.DialogResult.OK
     End Function
     ''' <summary>
     ''' 全てのコントロールのクリア確認メッセージを返す
@@ -56,11 +54,9 @@ Public Class S008DblEndless
     ''' </summary>
     ''' <returns>DialogResult</returns>
     Public Shared Function MSG_DecPointCut(ByVal msg As String, ByVal DecPoint As Integer) As System.Windows.Forms.DialogResult
-        Dim result As System.Windows.Forms.DialogResult
-
         ' DecPoint is the number of decimal places kept, so the message names the next place. For
         ' example, DecPoint 2 gives 第3位. msg is joined with no separator.
-        result = MessageBoxCust.Show(msg & _
+        MessageBoxCust.Show(msg & _
                                      "小数点【第" & DecPoint + 1 & "位】以下は切り捨てられます。", _
                                       "入力値の切り捨て", _
                                       System.Windows.Forms.MessageBoxButtons.OK, _
@@ -88,13 +84,11 @@ Public Class S008DblEndless
     ''' </summary>
     ''' <returns>DialogResult</returns>
     Public Shared Function MSG_InputErr() As System.Windows.Forms.DialogResult
-        Dim result As System.Windows.Forms.DialogResult
-        result = MessageBoxCust.Show( _
+        Return MessageBoxCust.Show( _
                                     "入力形式が間違っています。", _
                                     "入力エラー", _
                                      System.Windows.Forms.MessageBoxButtons.OK, _
                                      System.Windows.Forms.MessageBoxIcon.Warning)
-        Return result
 
     End Function
 
@@ -104,10 +98,9 @@ Public Class S008DblEndless
     ''' <returns>DialogResult</returns>
     Public Shared Function MSG_UnitChange(ByVal msg As String) As System.Windows.Forms.DialogResult
 
-        Dim result As System.Windows.Forms.DialogResult
         ' msg comes straight before に切り替えます, so it should name the target unit system. Yes means
         ' the caller may reset inputs.
-        result = MessageBoxCust.Show( _
+        Return MessageBoxCust.Show( _
                                 msg & "に切り替えます。" & _
                                 System.Environment.NewLine & _
                                 "特定の入力値がリセットされますがよろしいですか？", _
@@ -115,7 +108,6 @@ Public Class S008DblEndless
                                 System.Windows.Forms.MessageBoxButtons.YesNo, _
                                 System.Windows.Forms.MessageBoxIcon.Information, _
                                 System.Windows.Forms.MessageBoxDefaultButton.Button2)
-        Return result
 
     End Function
     ''' <summary>
@@ -137,9 +129,7 @@ Public Class S008DblEndless
     ''' </summary>
     Public Shared Sub MSG_ALLPRINT_NOTUNIT()
         ' This is a Sub, so the caller cannot read how the dialog was closed.
-        Dim result As System.Windows.Forms.DialogResult
-
-        result = MessageBoxCust.Show( _
+        MessageBoxCust.Show( _
                                    "印刷単位が選択されていません。", _
                                    "印刷単位未選択", _
                                    System.Windows.Forms.MessageBoxButtons.OK, _
@@ -150,9 +140,7 @@ Public Class S008DblEndless
     ''' PDF印刷時に印刷項目が未選択の時に出るメッセージ
     ''' </summary>
     Public Shared Sub MSG_ALLPRINT_NOTITEM()
-        Dim result As System.Windows.Forms.DialogResult
-
-        result = MessageBoxCust.Show( _
+        MessageBoxCust.Show( _
                                    "印刷項目が選択されていません。", _
                                    "印刷項目未選択", _
                                    System.Windows.Forms.MessageBoxButtons.OK, _
