@@ -39,10 +39,8 @@ Public Class S017EndlessT
     ''' </summary>
     Public Shared Sub MSG_InputNull(ByVal str As String)
 
-        Dim result As System.Windows.Forms.DialogResult
-
         ' str fills the brackets; a Nothing str joins as an empty name.
-        result = MessageBoxCust.Show( _
+        MessageBoxCust.Show( _
                             "【" & str & "】が未入力です。" & _
                                System.Environment.NewLine & _
                                " 入力項目を確認してください。", _
@@ -57,9 +55,7 @@ Public Class S017EndlessT
     ''' </summary>
     Public Shared Sub MSG_InputErr()
         ' This is a Sub, so no dialog result reaches the caller.
-        Dim result As System.Windows.Forms.DialogResult
-
-        result = MessageBoxCust.Show( _
+        MessageBoxCust.Show( _
                                   "入力形式が間違っています。", _
                                   "入力エラー", _
                                    System.Windows.Forms.MessageBoxButtons.OK, _
@@ -70,15 +66,13 @@ Public Class S017EndlessT
     ''' </summary>
     ''' <returns>DialogResult</returns>
     Public Shared Function MSG_AllClear() As System.Windows.Forms.DialogResult
-        Dim result As System.Windows.Forms.DialogResult
         ' No is the default, so an accidental Enter keeps the inputs.
-        result = MessageBoxCust.Show( _
+        Return MessageBoxCust.Show( _
                                     "全ての入力値がクリアされますがよろしいですか？", _
                                     "入力値の全クリア", _
                                     System.Windows.Forms.MessageBoxButtons.YesNo, _
                                     System.Windows.Forms.MessageBoxIcon.Question, _
                                     System.Windows.Forms.MessageBoxDefaultButton.Button2)
-        Return result
     End Function
 
 
@@ -88,10 +82,9 @@ Public Class S017EndlessT
     ''' <returns>DialogResult</returns>
     Public Shared Function MSG_UnitChange(ByVal msg As String) As System.Windows.Forms.DialogResult
 
-        Dim result As System.Windows.Forms.DialogResult
         ' msg comes straight before に切り替えます and should name the target unit system. Yes means some
         ' inputs will be reset.
-        result = MessageBoxCust.Show( _
+        Return MessageBoxCust.Show( _
                                 msg & "に切り替えます。" & _
                                 System.Environment.NewLine & _
                                 "特定の入力値がリセットされますがよろしいですか？", _
@@ -99,17 +92,14 @@ Public Class S017EndlessT
                                 System.Windows.Forms.MessageBoxButtons.YesNo, _
                                 System.Windows.Forms.MessageBoxIcon.Information, _
                                 System.Windows.Forms.MessageBoxDefaultButton.Button2)
-        Return result
 
     End Function
     ''' <summary>
     ''' PDF印刷時に印刷単位が未選択の時に出るメッセージ
     ''' </summary>
     Public Shared Sub MSG_ALLPRINT_NOTUNIT()
-        Dim result As System.Windows.Forms.DialogResult
-
         ' This only informs; there is no result for the caller to check.
-        result = MessageBoxCust.Show( _
+        MessageBoxCust.Show( _
                                    "印刷単位が選択されていません。", _
                                    "印刷単位未選択", _
                                    System.Windows.Forms.MessageBoxButtons.OK, _
@@ -121,9 +111,7 @@ Public Class S017EndlessT
     ''' PDF印刷時に印刷項目が未選択の時に出るメッセージ
     ''' </summary>
     Public Shared Sub MSG_ALLPRINT_NOTITEM()
-        Dim result As System.Windows.Forms.DialogResult
-
-        result = MessageBoxCust.Show( _
+        MessageBoxCust.Show( _
                                    "印刷項目が選択されていません。", _
                                    "印刷項目未選択", _
                                    System.Windows.Forms.MessageBoxButtons.OK, _
@@ -134,10 +122,8 @@ Public Class S017EndlessT
     ''' 計算が完了した項目がない時のメッセージを表示する。
     ''' </summary>
     Public Shared Sub MSG_ALLPRINT_NOTCALC()
-        Dim result As System.Windows.Forms.DialogResult
-
         ' Used when no item has finished calculating, so there is nothing to print.
-        result = MessageBoxCust.Show( _
+        MessageBoxCust.Show( _
                                 "計算が完了した項目がありません。", _
                                 "印刷項目なし", _
                                 System.Windows.Forms.MessageBoxButtons.OK, _
